@@ -135,6 +135,7 @@ Imports System.IO
             If xs.CanDeserialize(xtr) Then
                 Options = CType(xs.Deserialize(xtr), Options)
             Else
+                FIO.Close()
                 Options.SaveOptions()
             End If
             xtr.Close()

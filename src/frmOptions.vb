@@ -11,6 +11,7 @@ Partial Public Class frmOptions
     End Sub
 
     Dim m_eSellerate As New eSellerateRoutines
+    Dim m_Options As New Options
     Public isRegistered As Boolean = False
 
     Private Sub frmOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -23,6 +24,33 @@ Partial Public Class frmOptions
             lblRegisteredSN.Visible = True
             lblRegisteredSN.Text = "Serial Number: " & sSerialNum
         End If
+
+        m_Options.LoadOptions()
+        chkKeyPressed.Checked = m_Options.KeyPressed
+        chkMouseMoved.Checked = m_Options.MouseMoved
+        chkSingleClick.Checked = m_Options.SingleClick
+        chkDoubleClick.Checked = m_Options.DoubleClick
+        chkDisplayFullScreen.Checked = m_Options.DisplayFullScreen
+        chkDisplayRandomOrder.Checked = m_Options.DisplayRandomOrder
+        chkDisplayRandomLocation.Checked = m_Options.DisplayRandomLocation
+        nudChangeInterval.Value = m_Options.ChangeInterval
+    End Sub
+
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        m_Options.KeyPressed = chkKeyPressed.Checked
+        m_Options.MouseMoved = chkMouseMoved.Checked
+        m_Options.SingleClick = chkSingleClick.Checked
+        m_Options.DoubleClick = chkDoubleClick.Checked
+        m_Options.DisplayFullScreen = chkDisplayFullScreen.Checked
+        m_Options.DisplayRandomOrder = chkDisplayRandomOrder.Checked
+        m_Options.DisplayRandomLocation = chkDisplayRandomLocation.Checked
+        m_Options.ChangeInterval = nudChangeInterval.Value
+        m_Options.SaveOptions()
+        Me.Close()
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.Close()
     End Sub
 
     Private Sub btnEnterSerialNumber_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnterSerialNumber.Click
