@@ -20,13 +20,12 @@ Public Class RegistrationTests
     End Function
 
     ' Clicks button on a shown frmOptions and runs act in the frmRegister it opens, then closes that.
-    Private Shared Function OpenRegister(ByVal button As Button, ByVal act As Action(Of frmRegister)) As frmRegister
-        Dim frm As frmRegister = Nothing
+    Private Shared Sub OpenRegister(ByVal button As Button, ByVal act As Action(Of frmRegister))
         Dim failure As Exception = Nothing
         Dim onIdle As EventHandler = Nothing
         onIdle = Sub(s, e)
                      RemoveHandler Application.Idle, onIdle
-                     frm = CType(Application.OpenForms("frmRegister"), frmRegister)
+                     Dim frm As frmRegister = CType(Application.OpenForms("frmRegister"), frmRegister)
                      Try
                          act(frm)
                      Catch ex As Exception
@@ -37,8 +36,7 @@ Public Class RegistrationTests
         AddHandler Application.Idle, onIdle
         button.PerformClick()
         If failure IsNot Nothing Then Throw New Exception("In frmRegister", failure)
-        Return frm
-    End Function
+    End Sub
 
     Private Shared Function Enter(ByVal frm As frmRegister, ByVal serial As String) As String
         frm.txtSerialNumber.Text = serial
