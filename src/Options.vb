@@ -33,7 +33,7 @@ Imports System.IO
     ''' This is not a public member, so the serializer skips it and the file never records its own
     ''' location.
     ''' </summary>
-    Dim OptionsPath As String = Environment.SystemDirectory + "\TormeMex.opt"
+    Dim OptionsPath As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "TormeMex.opt")
 
     'Constuctor.
     Public Sub New()
@@ -132,12 +132,17 @@ Imports System.IO
             Dim xs As New XmlSerializer(GetType(Options))
             Dim FIO As New StreamReader(OptionsPath)
             Dim xtr As New XmlTextReader(FIO)
-            If xs.CanDeserialize(xtr) Then
-                Options = CType(xs.Deserialize(xtr), Options)
-            Else
+            Try
+                If xs.CanDeserialize(xtr) Then
+                    Options = CType(xs.Deserialize(xtr), Options)
+                Else
+                    FIO.Close()
+                    Options.SaveOptions()
+                End If
+            Catch ex As Exception When TypeOf ex Is XmlException OrElse TypeOf ex Is InvalidOperationException
                 FIO.Close()
                 Options.SaveOptions()
-            End If
+            End Try
             xtr.Close()
             FIO.Close()
 

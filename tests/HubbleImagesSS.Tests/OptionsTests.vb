@@ -6,7 +6,7 @@ Imports System.IO
 Public Class OptionsTests
     Implements IDisposable
 
-    Private ReadOnly OptionsPath As String = Environment.SystemDirectory & "\TormeMex.opt"
+    Private ReadOnly OptionsPath As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "TormeMex.opt")
 
     Public Sub New()
         Dispose()
@@ -46,9 +46,11 @@ Public Class OptionsTests
         Assert.False(File.Exists(OptionsPath))
     End Sub
 
-    <Fact>
-    Public Sub AFileWithAnotherRootIsRewrittenWithTheDefaults()
-        File.WriteAllText(OptionsPath, "<Other/>")
+    <Theory>
+    <InlineData("<Other/>")>
+    <InlineData("<Options><KeyPressed>false</KeyPr")>
+    Public Sub AnUnreadableFileIsRewrittenWithTheDefaults(ByVal content As String)
+        File.WriteAllText(OptionsPath, content)
         Using opts As frmOptions = Shown()
             Assert.True(opts.chkKeyPressed.Checked)
             Assert.Equal(10D, opts.nudChangeInterval.Value)
