@@ -17,7 +17,7 @@ Partial Public Class frmRegister
     Friend WithEvents btnPurchase As System.Windows.Forms.Button
     Friend WithEvents btnCancel As System.Windows.Forms.Button
 
-    Friend WithEvents lblRegsterMessage As System.Windows.Forms.Label
+    Friend WithEvents lblRegisterMessage As System.Windows.Forms.Label
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
@@ -33,7 +33,7 @@ Partial Public Class frmRegister
         Me.btnRegisterSerialNumber = New System.Windows.Forms.Button()
         Me.btnPurchase = New System.Windows.Forms.Button()
         Me.btnCancel = New System.Windows.Forms.Button()
-        Me.lblRegsterMessage = New System.Windows.Forms.Label()
+        Me.lblRegisterMessage = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
         'PictureBox1
@@ -100,19 +100,19 @@ Partial Public Class frmRegister
         Me.btnCancel.TabIndex = 5
         Me.btnCancel.Text = "Cancel"
         '
-        'lblRegsterMessage
+        'lblRegisterMessage
         '
-        Me.lblRegsterMessage.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblRegsterMessage.Location = New System.Drawing.Point(128, 264)
-        Me.lblRegsterMessage.Name = "lblRegsterMessage"
-        Me.lblRegsterMessage.Size = New System.Drawing.Size(352, 24)
-        Me.lblRegsterMessage.TabIndex = 6
+        Me.lblRegisterMessage.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblRegisterMessage.Location = New System.Drawing.Point(128, 264)
+        Me.lblRegisterMessage.Name = "lblRegisterMessage"
+        Me.lblRegisterMessage.Size = New System.Drawing.Size(352, 24)
+        Me.lblRegisterMessage.TabIndex = 6
         '
         'frmRegister
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(504, 294)
-        Me.Controls.Add(Me.lblRegsterMessage)
+        Me.Controls.Add(Me.lblRegisterMessage)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnPurchase)
         Me.Controls.Add(Me.btnRegisterSerialNumber)

@@ -41,7 +41,7 @@ Partial Public Class frmRegister
             If ValidSerialNum <> -1 Then
                 'SaveSetting application name, section name, key name, key value
                 SaveSetting("PrivoVik", "HubbleImagesSS", "SerialNumber", "" & sSerialNum)
-                Me.lblRegsterMessage.Text = "Thank-You for registering Hubble Images ScreenSaver."
+                Me.lblRegisterMessage.Text = "Thank-You for registering Hubble Images ScreenSaver."
                 Me.btnCancel.Text = "Ok"
                 ' gfrmOptions must be assigned before this button is used, or these lines throw.
                 gfrmOptions.isRegistered = True
@@ -50,12 +50,12 @@ Partial Public Class frmRegister
                 gfrmOptions.lblRegisteredSN.Visible = True
                 gfrmOptions.lblRegisteredSN.Text = "Serial Number: " & sSerialNum
             Else
-                Me.lblRegsterMessage.ForeColor = Drawing.Color.Red
-                Me.lblRegsterMessage.Text = "Invalid serial number."
+                Me.lblRegisterMessage.ForeColor = Drawing.Color.Red
+                Me.lblRegisterMessage.Text = "Invalid serial number."
             End If
         Else
-            Me.lblRegsterMessage.ForeColor = Drawing.Color.Red
-            Me.lblRegsterMessage.Text = "Please enter a serial number."
+            Me.lblRegisterMessage.ForeColor = Drawing.Color.Red
+            Me.lblRegisterMessage.Text = "Please enter a serial number."
         End If
     End Sub
 End Class

@@ -41,7 +41,7 @@ Public Class RegistrationTests
     Private Shared Function Enter(ByVal frm As frmRegister, ByVal serial As String) As String
         frm.txtSerialNumber.Text = serial
         frm.btnRegisterSerialNumber.PerformClick()
-        Return frm.lblRegsterMessage.Text
+        Return frm.lblRegisterMessage.Text
     End Function
 
     <Fact>
