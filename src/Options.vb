@@ -115,9 +115,7 @@ Imports System.IO
     'Other Methods
     Public Function IsOptionFileExisting() As Boolean
         ' FileInfo.Exists is also false when the path names a directory.
-        Dim FInfo As New FileInfo(OptionsPath)
-        IsOptionFileExisting = FInfo.Exists
-        Return IsOptionFileExisting
+        Return New FileInfo(OptionsPath).Exists
     End Function
 
     ''' <summary>
